@@ -473,12 +473,13 @@ Partial Public Class NS_ProcedureScheduling
                     genFunction.RunScript(Me, "ShowError('Warning','Entry already added');", False)
                     CType(repeat.FindControl("TxtProcedurelist"), HtmlInputText).Focus()
                     dt.Clear()
-                    genFunction.RunScript(Me, "ResetRepeater()", False)
+                    genFunction.RunScript(Me, "ResetRepeaters()", False)
                     Exit Sub
                 End If
 
 
 
+                Dim listRow As DataRow = dr
                 Dim FreqDisplay As New DataTable
                 FreqDisplay.Columns.Add("FreqId")
                 FreqDisplay.Columns.Add("FreqName")
@@ -535,6 +536,7 @@ Partial Public Class NS_ProcedureScheduling
 
                 Rptr_TimeTable.DataSource = FreqDisplay
                 Rptr_TimeTable.DataBind()
+                dr = listRow
 
 
                 dr.Item("ProcName") = CType(repeat.FindControl("TxtProcedurelist"), HtmlInputText).Value
@@ -1058,7 +1060,7 @@ Partial Public Class NS_ProcedureScheduling
             End If
 
         ElseIf (hdnPageState.Value = "RESCHEDULE") Then
-            hdnActionState.Value = "RescheduleMed"
+            hdnActionState.Value = "RescheduleProc"
             genFunction.RunScript(Me, "UserMsgBox('Do you want to Reschedule the Procedure','Continue Schedule Procedure')", False)
         End If
     End Sub
