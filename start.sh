@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Starts the procedure scheduling page in its host: installs what is missing, starts PostgreSQL and loads
-# db/schema.sql and db/seed.sql, builds the site (src/) and the sign-in stand-in (stubs/), then runs
-# fastcgi-mono-server4 behind nginx on 127.0.0.1:8080. Run it again to restart with a fresh seed.
+# db/schema.sql and db/seed.sql, installs the client libraries (npm), builds the site (src/) and the sign-in
+# stand-in (stubs/), then runs fastcgi-mono-server4 behind nginx on 127.0.0.1:8080. Run it again to restart with a fresh seed.
 set -euo pipefail
 cd "$(dirname "$0")"
 root=$(pwd)
@@ -12,6 +12,8 @@ command -v mono >/dev/null || missing="$missing mono-complete"
 command -v fastcgi-mono-server4 >/dev/null || missing="$missing mono-fastcgi-server4"
 command -v nginx >/dev/null || missing="$missing nginx"
 command -v pg_ctlcluster >/dev/null || missing="$missing postgresql"
+command -v npm >/dev/null || missing="$missing npm"
+command -v curl >/dev/null || missing="$missing curl"
 if [ -n "$missing" ]; then
     apt-get update -q
     DEBIAN_FRONTEND=noninteractive apt-get install -y -q $missing
@@ -28,6 +30,7 @@ for sql in db/schema.sql db/seed.sql; do
     PGPASSWORD=nurse psql -h 127.0.0.1 -U nurse -d nursing -q -v ON_ERROR_STOP=1 -o /dev/null -c "SET client_min_messages = warning" -f "$sql"
 done
 
+npm install --no-audit --no-fund --loglevel=error
 dotnet build src/App.vbproj -nologo -v q
 dotnet build stubs/SignIn.vbproj -nologo -v q
 

@@ -1106,4 +1106,39 @@ Partial Public Class NS_ProcedureScheduling
         Return TotalAmount
     End Function
 
+    <System.Web.Services.WebMethod(EnableSession:=True)>
+    Public Shared Function GetProcedureList(ByVal paramData As Dictionary(Of String, String)) As String
+        Dim nsProcedrBLL As New NSProcedureBLL
+        Dim genFunction As New GenFunction
+        Dim ProcedureList As String = ""
+        Try
+            ProcedureList = ToPickList(nsProcedrBLL.GetProcedureList(CType(System.Web.HttpContext.Current.Session("HoCode"), String), paramData.Item("Text")), "PD_CODE", "PDC_DESC")
+        Catch ex As Exception
+            genFunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " + ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+        End Try
+        Return ProcedureList
+    End Function
+
+    <System.Web.Services.WebMethod()>
+    Public Shared Function GetFrequencyList(ByVal paramData As Dictionary(Of String, String)) As String
+        Dim nsProcedrBLL As New NSProcedureBLL
+        Dim genFunction As New GenFunction
+        Dim FrequencyList As String = ""
+        Try
+            FrequencyList = ToPickList(nsProcedrBLL.GetFrequencyList(paramData.Item("Text")), "FM_CODE", "FMC_DESC")
+        Catch ex As Exception
+            genFunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " + ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+        End Try
+        Return FrequencyList
+    End Function
+
+    ''' <summary>The rows as the JSON list that the footer's pick lists show: [{"Code":..,"Desc":..}].</summary>
+    Private Shared Function ToPickList(ByVal table As DataTable, ByVal codeColumn As String, ByVal descColumn As String) As String
+        Dim items As New List(Of Dictionary(Of String, String))
+        For Each row As DataRow In table.Rows
+            items.Add(New Dictionary(Of String, String) From {{"Code", CStr(row(codeColumn))}, {"Desc", CStr(row(descColumn))}})
+        Next
+        Return New JavaScriptSerializer().Serialize(items)
+    End Function
+
 End Class

@@ -151,12 +151,23 @@ Public Class PageJobTests
 
     <Fact>
     Public Sub TheQuantityPageMethodMultipliesDaysByTheFrequencysDoses()
-        Using client As New Net.Http.HttpClient()
-            Dim answer As String = client.PostAsync(PageSession.Site & "/NS/ProcedureScheduling.aspx/GetTotalAmount",
-                New Net.Http.StringContent("{""paramData"":{""FMCODE"":""F03"",""Days"":""4""}}", Text.Encoding.UTF8, "application/json")).Result.Content.ReadAsStringAsync().Result
+        Assert.Equal("{""d"":""12""}", New PageSession().PageMethod("GetTotalAmount", "{""paramData"":{""FMCODE"":""F03"",""Days"":""4""}}"))
+    End Sub
 
-            Assert.Equal("{""d"":""12""}", answer)
-        End Using
+    <Fact>
+    Public Sub TheProcedureListHoldsTheSignedInHospitalsProceduresMatchingTheText()
+        Dim page As New PageSession()
+
+        Assert.Equal("{""d"":""[{\""Code\"":\""PD001\"",\""Desc\"":\""Wound Dressing\""}]""}",
+                     page.PageMethod("GetProcedureList", "{""paramData"":{""Text"":""dress""}}"))
+        Assert.DoesNotContain("Tracheostomy", page.PageMethod("GetProcedureList", "{""paramData"":{""Text"":""""}}"))
+    End Sub
+
+    <Fact>
+    Public Sub TheFrequencyListHoldsTheFrequencies()
+        Assert.Equal("{""d"":""[{\""Code\"":\""F01\"",\""Desc\"":\""Once a day\""},{\""Code\"":\""F02\"",\""Desc\"":\""Twice a day\""}," &
+                     "{\""Code\"":\""F03\"",\""Desc\"":\""Three times a day\""}]""}",
+                     New PageSession().PageMethod("GetFrequencyList", "{""paramData"":{""Text"":""""}}"))
     End Sub
 
     <Fact>

@@ -53,6 +53,11 @@ Public Class PageSession
         Return If(match.Success, match.Value, Nothing)
     End Function
 
+    ''' <summary>Calls a page method as the page's script does: a JSON POST to ProcedureScheduling.aspx/NAME.</summary>
+    Public Function PageMethod(ByVal methodName As String, ByVal json As String) As String
+        Return client.PostAsync("/NS/ProcedureScheduling.aspx/" & methodName, New StringContent(json, Text.Encoding.UTF8, "application/json")).Result.Content.ReadAsStringAsync().Result
+    End Function
+
     ''' <summary>Clicks an image button (posting NAME.x and NAME.y).</summary>
     Public Function Click(ByVal button As String) As String
         Return Post(button & ".x", "5", button & ".y", "5")
