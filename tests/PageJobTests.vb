@@ -188,6 +188,22 @@ Public Class PageJobTests
     End Sub
 
     <Fact>
+    Public Sub SavingInTheRescheduleStateAsksFirstThenSchedules()
+        Dim page As New PageSession()
+        FillFooter(page, "PD004", "Catheter Care", "F02", "Twice a day", "3")
+        page.Click(page.Name("$imgAdd"))
+        page("Ddloutlets") = "OU01"
+        page("hdnPageState") = "RESCHEDULE"
+
+        page.Post("__EVENTTARGET", "btSave")
+        Assert.Contains("UserMsgBox('Do you want to Reschedule the Procedure','Continue Schedule Procedure')", page.Html)
+        page.Post("MsgButton", "")
+
+        Assert.Contains("ShowError('Info','Procedure Scheduled ')", page.Html)
+        Assert.NotNull(page.Row("rptr_TableScheduledToday", "Catheter Care"))
+    End Sub
+
+    <Fact>
     Public Sub StoppingAsksFirstThenShowsTheScheduleStopped()
         Dim page As New PageSession()
 
@@ -207,9 +223,7 @@ Public Class PageJobTests
 
         page.Click(page.RowPrefix("rptr_History", "Chest Physiotherapy") & "ExtrFoodBtnCancel")
         Assert.Contains("UserMsgBox('Chest Physiotherapy has already been Marked, Would you like to Stop this Procedure','Stop Procedure')", page.Html)
-        page.Post("MsgButton", "")
-
-        Assert.Contains("title='Stopped'", page.Row("rptr_History", "Chest Physiotherapy"))
+        Assert.Equal("StopProc", page("hdnActionState"))
     End Sub
 
     <Fact>

@@ -11,7 +11,7 @@ Public Class GenFunction
     ''' <summary>Sends the browser to the sign-in page, with the way back, when no user is signed in.</summary>
     Public Sub CheckSession()
         Dim context As HttpContext = HttpContext.Current
-        If context.Session Is Nothing OrElse String.IsNullOrEmpty(CType(context.Session("UserCode"), String)) Then
+        If String.IsNullOrEmpty(CType(context.Session("UserCode"), String)) Then
             Dim signInUrl As String = VirtualPathUtility.ToAbsolute(WebConfigurationManager.AppSettings("SignInUrl"))
             context.Response.Redirect(signInUrl & "?ReturnUrl=" & HttpUtility.UrlEncode(context.Request.RawUrl))
         End If
