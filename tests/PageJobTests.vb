@@ -74,8 +74,7 @@ Public Class PageJobTests
         page.Click(page.Name("$imgAdd"))
         page.Post("__EVENTTARGET", "btSave")
 
-        Assert.Equal("07:30:00,21:15:00", Scalar("SELECT string_agg(t.pst_time::text, ',' ORDER BY t.pst_slno) FROM procedure_schedule_times t " &
-                                                 "JOIN procedure_schedules s ON s.pnc_slno = t.pnc_slno WHERE s.pd_code = 'PD004'"))
+        Assert.Equal("07:30:00,21:15:00", SavedDoseTimes("PD004"))
     End Sub
 
     <Fact>
@@ -183,8 +182,7 @@ Public Class PageJobTests
         page.Post("__EVENTTARGET", "btSave")
         Assert.Contains("ShowError('Info','Procedure Scheduled')", page.Html)
         Assert.NotNull(page.Row("rptr_TableScheduledToday", "Catheter Care"))
-        Assert.Equal("08:00:00,20:00:00", Scalar("SELECT string_agg(t.pst_time::text, ',' ORDER BY t.pst_slno) FROM procedure_schedule_times t " &
-                                                 "JOIN procedure_schedules s ON s.pnc_slno = t.pnc_slno WHERE s.pd_code = 'PD004'"))
+        Assert.Equal("08:00:00,20:00:00", SavedDoseTimes("PD004"))
     End Sub
 
     <Fact>
@@ -256,6 +254,12 @@ Public Class PageJobTests
         Assert.Contains("ShowError('Info','Procedure Scheduled')", page.Html)
         Assert.NotNull(page.Row("rptr_TableScheduledToday", "Wound Dressing"))
     End Sub
+
+    ''' <summary>The dose times saved for the procedure's schedule, in order ("08:00:00,20:00:00").</summary>
+    Private Shared Function SavedDoseTimes(ByVal procedureCode As String) As Object
+        Return Scalar("SELECT string_agg(t.pst_time::text, ',' ORDER BY t.pst_slno) FROM procedure_schedule_times t " &
+                      "JOIN procedure_schedules s ON s.pnc_slno = t.pnc_slno WHERE s.pd_code = '" & procedureCode & "'")
+    End Function
 
     Private Shared Sub FillFooter(ByVal page As PageSession, ByVal procedureCode As String, ByVal procedure As String,
                                   ByVal frequencyCode As String, ByVal frequency As String, ByVal days As String)
