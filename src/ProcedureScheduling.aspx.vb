@@ -504,7 +504,7 @@ Partial Public Class NS_ProcedureScheduling
                         dr = FreqDisplay.NewRow()
                         dr("FreqId") = counter
                         dr("FreqName") = dtr("FMC_DESC")
-                        If (TimesList.Count > 0) Then
+                        If (counter < TimesList.Count) Then
                             dr("FreqTime") = TimesList(counter).ToString("hh:mm tt", CultureInfo.InvariantCulture)
                         Else
                             dr("FreqTime") = genFun.GetDateString(dtr("FMNTime"), "hh:mm tt")
@@ -669,7 +669,7 @@ Partial Public Class NS_ProcedureScheduling
                         dr = FreqDisplay.NewRow()
                         dr("FreqId") = counter
                         dr("FreqName") = dtr("FMC_DESC")
-                        If (TimesList.Count > 0) Then
+                        If (counter < TimesList.Count) Then
                             dr("FreqTime") = TimesList(counter).ToString("hh:mm tt", CultureInfo.InvariantCulture)
                         Else
                             dr("FreqTime") = genFun.GetDateString(dtr("FMNTime"), "hh:mm tt")

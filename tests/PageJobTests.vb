@@ -48,6 +48,10 @@ Public Class PageJobTests
         Assert.Contains("Afternoon", page.Html)
         Assert.Equal("6", page("$TxtQty"))
         Assert.Contains("FrequenctSetDiv()", page.Html)
+
+        page("$hdn_FooterDoseTime") = "[""07:30 AM""]"
+        page.Click(page.Name("$ImageButton2"))
+        Assert.Equal({"07:30 AM", "02:00 PM", "08:00 PM"}, page.Fields.Where(Function(f) f.Key.EndsWith("$txtFreqTime")).Select(Function(f) f.Value))
     End Sub
 
     <Fact>
@@ -81,6 +85,7 @@ Public Class PageJobTests
     Public Sub AddingAProcedurePutsItInTheNewList()
         Dim page As New PageSession()
         FillFooter(page, "PD004", "Catheter Care", "F02", "Twice a day", "3")
+        page("$hdn_FooterDoseTime") = "[""07:30 AM""]"
 
         page.Click(page.Name("$imgAdd"))
 
