@@ -48,7 +48,6 @@ Partial Public Class NS_ProcedureScheduling
     Sub ScheduleTableRepeaterInitialize()
 
         Dim DT As New DataTable
-        Dim genFun As New GenFunction
 
         DT.Columns.Add("Slno")
         DT.Columns.Add("ProcSlno")
@@ -214,7 +213,6 @@ Partial Public Class NS_ProcedureScheduling
 #Region "TodaysSchedule"
     Public Function SaveData() As Boolean
 
-        Dim ProcListdto As New ProcedureScheduleDto
         Dim genFunction As New GenFunction
         Dim ScheduleList As New List(Of ProcedureScheduleDto)
         Dim pnNotes As String
@@ -281,7 +279,6 @@ Partial Public Class NS_ProcedureScheduling
     Function validateDataPage() As Boolean
         Dim genFunction As New GenFunction
         Try
-            Dim visitno As String = Request.QueryString("IpNo")
             If (Ddloutlets.SelectedItem.Value = "0") Then
                 genFunction.RunScript(Me, "ShowError('Warning','Please Select An Outlet');", False)
                 Ddloutlets.Focus()
@@ -449,8 +446,6 @@ Partial Public Class NS_ProcedureScheduling
                 Dim repeat As Control = RptProcedScheduling.Controls(RptProcedScheduling.Controls.Count - 1).Controls(0)
 
 
-                Dim FooterSerialNumber2 As String = CType(repeat.FindControl("hdn_FooterItemSlno"), HtmlInputHidden).Value
-
                 If (dt.Select("ProcSlno='" + CType(repeat.FindControl("hdn_FooterItemSlno"), HtmlInputHidden).Value + "' AND ProcCancel <> 'C' ").Count <> 0) And hdnMode.Value = "E" Then
                     If (dt.Select("ProcSlno<>'" + CType(repeat.FindControl("hdn_FooterItemSlno"), HtmlInputHidden).Value + "' AND ProcCode='" + CType(repeat.FindControl("hidFootprocedureCode"), HtmlInputHidden).Value + "'").Count <> 0) Then
                         genFunction.RunScript(Me, "ShowError('Warning','Procedure Already added');", False)
@@ -518,7 +513,6 @@ Partial Public Class NS_ProcedureScheduling
                     End While
 
                 End If
-                Dim Dt_Days As New DataTable
 
                 If (FreqDisplay.Rows.Count > 0) Then
                     Dim strDays As String = CType(repeat.FindControl("TxtDays"), HtmlInputText).Value
@@ -612,7 +606,6 @@ Partial Public Class NS_ProcedureScheduling
                         dr.Item("Total") = CType(.Items(i).FindControl("hdnTotal"), HtmlInputHidden).Value
                         dr.Item("Saved") = CType(.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
                         dr.Item("Edited") = CType(.Items(i).FindControl("hidEdited"), HtmlInputHidden).Value
-                        Dim ItemSlNo As String = CType(.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
                         MaxId = dr.Item("ProcSlno")
                         dt.Rows.Add(dr)
                     Next
@@ -683,7 +676,6 @@ Partial Public Class NS_ProcedureScheduling
                         FreqDisplay.Rows.Add(dr)
                     End While
                 End If
-                Dim Dt_Days As New DataTable
 
                 If (FreqDisplay.Rows.Count > 0) Then
                     Dim strDays As String = CType(repeatr.FindControl("TxtDays"), HtmlInputText).Value
@@ -711,14 +703,12 @@ Partial Public Class NS_ProcedureScheduling
                 repeatr = Nothing
 
                 If (FreqDisplay.Rows.Count > 0) Then
-                    Dim repeatr1 As Control = RptProcedScheduling.Controls(RptProcedScheduling.Controls.Count - 1).Controls(0)
                     'BreakTheGlass
                     hdnActionState.Value = "FreqencyTimeSet"
                     If (hdnCalculation.Value = "") Then
                         genFun.RunScript(Me, "AdjustResolution()", False)
                         genFun.RunScript(Me, "FrequenctSetDiv()", False)
                     End If
-                    repeatr1 = Nothing
 
                     RptProcedScheduling.Controls(RptProcedScheduling.Controls.Count - 1).Controls(0).FindControl("imgAdd").Focus()
 
@@ -746,17 +736,8 @@ Partial Public Class NS_ProcedureScheduling
     Protected Sub Rptr_TimeTable_ItemCommand(source As Object, e As RepeaterCommandEventArgs) Handles Rptr_TimeTable.ItemCommand
 
 
-        Dim dt As New DataTable
-        Dim genFun As New GenFunction
-        dt.Columns.Add("FreqId")
-        dt.Columns.Add("FreqName")
-        dt.Columns.Add("FreqTime")
         Select Case e.CommandName
             Case "AddRow"
-                With Rptr_TimeTable
-                    For i As Integer = 0 To Rptr_TimeTable.Items.Count - 1
-                    Next
-                End With
                 Dim js As New JavaScriptSerializer()
 
                 Dim TimesList As New ArrayList()
