@@ -215,7 +215,7 @@ Partial Public Class NS_ProcedureScheduling
 
         Dim genFunction As New GenFunction
         Dim ScheduleList As New List(Of ProcedureScheduleDto)
-        Dim pnNotes As String
+        Dim scheduleTimeText As String
         For itemindex As Integer = 0 To RptProcedScheduling.Items.Count - 1
             If ((DirectCast(RptProcedScheduling.Items(itemindex).FindControl("hdnItemCancel") _
                         , HtmlInputHidden)).Value <> "C") Then
@@ -237,11 +237,11 @@ Partial Public Class NS_ProcedureScheduling
                 ProcListdtoNew.PNN_GIVEDAYS = 0
                 ProcListdtoNew.PD_CODE = CType(RptProcedScheduling.Items(itemindex).FindControl("hdnProcCode"), HtmlInputHidden).Value
                 ProcListdtoNew.ItemSlno = Val(CType(RptProcedScheduling.Items(itemindex).FindControl("hdnItemId"), HtmlInputHidden).Value)
-                pnNotes = String.Format("{0} {1}", DateTime.Now.Date.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture), DirectCast(RptProcedScheduling.Items(itemindex).FindControl("hdnTime"), HtmlInputHidden).Value)
+                scheduleTimeText = String.Format("{0} {1}", DateTime.Now.Date.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture), DirectCast(RptProcedScheduling.Items(itemindex).FindControl("hdnTime"), HtmlInputHidden).Value)
 
 
-                genFunction.ConvertToDate(pnNotes, ProcListdtoNew.ScheduleDate, "dd/MM/yyyy hh:mm tt")
-                genFunction.ConvertToDate(pnNotes, ProcListdtoNew.PND_DATE, "dd/MM/yyyy hh:mm tt")
+                genFunction.ConvertToDate(scheduleTimeText, ProcListdtoNew.ScheduleDate, "dd/MM/yyyy hh:mm tt")
+                genFunction.ConvertToDate(scheduleTimeText, ProcListdtoNew.PND_DATE, "dd/MM/yyyy hh:mm tt")
                 ProcListdtoNew.FM_CODE = CType(RptProcedScheduling.Items(itemindex).FindControl("hdnDosageCode"), HtmlInputHidden).Value
                 If (CType(RptProcedScheduling.Items(itemindex).FindControl("hdnDay"), HtmlInputHidden).Value <> "") Then
                     ProcListdtoNew.PNN_DAYS = CType(RptProcedScheduling.Items(itemindex).FindControl("hdnDay"), HtmlInputHidden).Value
@@ -250,10 +250,10 @@ Partial Public Class NS_ProcedureScheduling
                 End If
 
                 If Not String.IsNullOrEmpty(CType(RptProcedScheduling.Items(itemindex).FindControl("hdnDosageTime"), HtmlInputHidden).Value) Then   'DoseTime
-                    Dim DoseTime1 As String = CType(RptProcedScheduling.Items(itemindex).FindControl("hdnDosageTime"), HtmlInputHidden).Value
+                    Dim TimesJson As String = CType(RptProcedScheduling.Items(itemindex).FindControl("hdnDosageTime"), HtmlInputHidden).Value
                     Dim serializer As New JavaScriptSerializer()
-                    Dim deserializeJsonObject As List(Of DateTime) = serializer.Deserialize(Of List(Of DateTime))(DoseTime1)
-                    ProcListdtoNew.FreqTime = deserializeJsonObject
+                    Dim TimesList As List(Of DateTime) = serializer.Deserialize(Of List(Of DateTime))(TimesJson)
+                    ProcListdtoNew.FreqTime = TimesList
 
                 End If
                 ScheduleList.Add(ProcListdtoNew)
