@@ -1295,7 +1295,7 @@ Namespace ASP
             ctrl.CssClass = "NewButton listingBtn"
             ctrl.ID = "ImagebtnAdd"
             ctrl.ToolTip = "Add Item"
-            ctrl.TabIndex = CShort(15)
+            ctrl.TabIndex = 15
             Return ctrl
         End Function
 
